@@ -65,21 +65,12 @@ End Class
 
 ' One row: its children are the cells, one per visible column.
 Public Class GridItem
-    Inherits Control
-    Implements INamingContainer, IDataItemContainer
+    Inherits RepeaterItem
 
     Friend Sub New(dataItem As Object, index As Integer)
+        MyBase.New(index, ListItemType.Item)
         Me.DataItem = dataItem
-        DataItemIndex = index
     End Sub
-
-    Public ReadOnly Property DataItem As Object Implements IDataItemContainer.DataItem
-    Public ReadOnly Property DataItemIndex As Integer Implements IDataItemContainer.DataItemIndex
-    Public ReadOnly Property DisplayIndex As Integer Implements IDataItemContainer.DisplayIndex
-        Get
-            Return DataItemIndex
-        End Get
-    End Property
 End Class
 
 Public Class GridNeedDataSourceEventArgs
@@ -207,7 +198,7 @@ Public Class RadGrid
         Next
         writer.RenderEndTag()
         For Each row In rows
-            writer.AddAttribute(HtmlTextWriterAttribute.Class, If(row.DataItemIndex Mod 2 = 0, "rgRow", "rgAltRow"))
+            writer.AddAttribute(HtmlTextWriterAttribute.Class, If(row.ItemIndex Mod 2 = 0, "rgRow", "rgAltRow"))
             writer.RenderBeginTag(HtmlTextWriterTag.Tr)
             For index = 0 To columns.Count - 1
                 columns(index).ItemStyle.AddAttributesToRender(writer)

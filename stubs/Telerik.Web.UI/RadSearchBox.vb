@@ -11,21 +11,12 @@ Namespace SearchBox
     End Class
 
     Public Class DropDownItem
-        Inherits Control
-        Implements INamingContainer, IDataItemContainer
+        Inherits RepeaterItem
 
-        Public Sub New(dataItem As Object, index As Integer)
+        Friend Sub New(dataItem As Object, index As Integer)
+            MyBase.New(index, ListItemType.Item)
             Me.DataItem = dataItem
-            DataItemIndex = index
         End Sub
-
-        Public ReadOnly Property DataItem As Object Implements IDataItemContainer.DataItem
-        Public ReadOnly Property DataItemIndex As Integer Implements IDataItemContainer.DataItemIndex
-        Public ReadOnly Property DisplayIndex As Integer Implements IDataItemContainer.DisplayIndex
-            Get
-                Return DataItemIndex
-            End Get
-        End Property
     End Class
 
 End Namespace
