@@ -29,8 +29,9 @@ Public Class Site
                 Using client As New HttpClient
                     If client.GetAsync(Url).Result.IsSuccessStatusCode Then Exit Do
                 End Using
-            Catch ex As AggregateException When waited.Elapsed.TotalSeconds < 120
+            Catch ex As AggregateException
             End Try
+            If waited.Elapsed.TotalSeconds > 120 Then Throw New TimeoutException("The site did not start at " & Url)
             Threading.Thread.Sleep(500)
         Loop
     End Sub
