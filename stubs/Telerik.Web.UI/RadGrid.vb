@@ -82,7 +82,6 @@ Public Class RadGrid
     Implements IPostBackEventHandler, INamingContainer
 
     Private bindNow As Boolean
-    Private rows As New List(Of GridItem)
 
     Public Sub New()
         MyBase.New(HtmlTextWriterTag.Div)
@@ -147,7 +146,6 @@ Public Class RadGrid
         RaiseEvent NeedDataSource(Me, New GridNeedDataSourceEventArgs)
         ViewState("Bound") = True
         Controls.Clear()
-        rows.Clear()
         Dim items = If(TypeOf DataSource Is IListSource, CType(DataSource, IListSource).GetList(), CType(DataSource, IEnumerable)).Cast(Of Object)()
         If Not String.IsNullOrEmpty(SortExpression) Then
             Dim byValue = Comparer(Of Object).Create(Function(x, y) Comparer.DefaultInvariant.Compare(x, y))
@@ -156,7 +154,7 @@ Public Class RadGrid
                 items.OrderBy(Function(item) DataBinder.Eval(item, SortExpression), byValue))
         End If
         For Each dataItem In items.ToList()
-            Dim row As New GridItem(dataItem, rows.Count) With {.ID = "i" & rows.Count}
+            Dim row As New GridItem(dataItem, Controls.Count) With {.ID = "i" & Controls.Count}
             Controls.Add(row)
             For Each column In VisibleColumns()
                 Dim cell As New PlaceHolder
@@ -164,7 +162,6 @@ Public Class RadGrid
                 row.Controls.Add(cell)
             Next
             row.DataBind()
-            rows.Add(row)
         Next
     End Sub
 
@@ -197,7 +194,7 @@ Public Class RadGrid
             writer.RenderEndTag()
         Next
         writer.RenderEndTag()
-        For Each row In rows
+        For Each row In Controls.OfType(Of GridItem)()
             writer.AddAttribute(HtmlTextWriterAttribute.Class, If(row.ItemIndex Mod 2 = 0, "rgRow", "rgAltRow"))
             writer.RenderBeginTag(HtmlTextWriterTag.Tr)
             For index = 0 To columns.Count - 1

@@ -35,7 +35,6 @@ Public Class RadSearchBox
         " return false; }"
 
     Private searchText As String = ""
-    Private found As New List(Of SearchBox.DropDownItem)
 
     Public Property Skin As String
     Public Property MaxResultCount As Integer
@@ -57,18 +56,16 @@ Public Class RadSearchBox
     ' Lists the items whose DataTextField contains the typed text, case ignored, MaxResultCount at most.
     Public Sub RaisePostBackEvent(eventArgument As String) Implements IPostBackEventHandler.RaisePostBackEvent
         Controls.Clear()
-        found.Clear()
         If searchText.Trim() = "" Then Return
         Dim rows As IEnumerable = If(TypeOf DataSource Is IListSource, CType(DataSource, IListSource).GetList(), CType(DataSource, IEnumerable))
         For Each row In rows
-            If found.Count >= MaxResultCount Then Exit For
+            If Controls.Count >= MaxResultCount Then Exit For
             Dim text = DataBinder.GetPropertyValue(row, DataTextField, Nothing)
             If text.IndexOf(searchText.Trim(), StringComparison.OrdinalIgnoreCase) < 0 Then Continue For
-            Dim item As New SearchBox.DropDownItem(row, found.Count) With {.ID = "i" & found.Count}
+            Dim item As New SearchBox.DropDownItem(row, Controls.Count) With {.ID = "i" & Controls.Count}
             DropDownSettings.ItemTemplate.InstantiateIn(item)
             Controls.Add(item)
             item.DataBind()
-            found.Add(item)
         Next
     End Sub
 
@@ -91,14 +88,14 @@ Public Class RadSearchBox
         writer.AddAttribute(HtmlTextWriterAttribute.Onclick, search)
         writer.RenderBeginTag(HtmlTextWriterTag.Input)
         writer.RenderEndTag()
-        If found.Count = 0 Then Return
+        If Controls.Count = 0 Then Return
         writer.AddAttribute(HtmlTextWriterAttribute.Class, "rsbDropDown")
         writer.AddStyleAttribute(HtmlTextWriterStyle.Overflow, "auto")
         If Not DropDownSettings.Height.IsEmpty Then writer.AddStyleAttribute(HtmlTextWriterStyle.Height, DropDownSettings.Height.ToString())
         If Not DropDownSettings.Width.IsEmpty Then writer.AddStyleAttribute(HtmlTextWriterStyle.Width, DropDownSettings.Width.ToString())
         writer.RenderBeginTag(HtmlTextWriterTag.Div)
         writer.RenderBeginTag(HtmlTextWriterTag.Ul)
-        For Each item In found
+        For Each item In Controls.OfType(Of SearchBox.DropDownItem)()
             Dim keys = (If(DataKeyNames, New String() {})).Select(
                 Function(key) HttpUtility.JavaScriptStringEncode(key, True) & ":" &
                     HttpUtility.JavaScriptStringEncode(DataBinder.GetPropertyValue(item.DataItem, key, Nothing), True))
