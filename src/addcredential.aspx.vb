@@ -88,9 +88,14 @@ Partial Public Class remotesessionlauncher_addcredential
         End If
     End Sub
 
+    ' Each host filter list and the Hosts column whose values it lists.
+    Private Function HostFilters() As Tuple(Of Telerik.Web.UI.RadComboBox, String)()
+        Return {Tuple.Create(HostTypes, "HostType"), Tuple.Create(OperatingSystems, "OperatingSystem")}
+    End Function
+
     ' Host Type(s) and Operating System(s) list the values found among the chosen site's hosts.
     Private Sub FillHostFilters()
-        For Each pair In {Tuple.Create(HostTypes, "HostType"), Tuple.Create(OperatingSystems, "OperatingSystem")}
+        For Each pair In HostFilters()
             pair.Item1.DataSource = RunSql("SELECT DISTINCT " & pair.Item2 & " AS Value FROM Hosts WHERE SiteID = @p0 AND " & pair.Item2 & " <> '' ORDER BY 1", Sites.SelectedValue)
             pair.Item1.DataTextField = "Value"
             pair.Item1.DataValueField = "Value"
@@ -129,7 +134,7 @@ Partial Public Class remotesessionlauncher_addcredential
         For Each value In SplitList(HostNameExclude.Text)
             sql &= " AND instr(lower(HostName), lower(" & parameter(value) & ")) = 0"
         Next
-        For Each pair In {Tuple.Create(HostTypes, "HostType"), Tuple.Create(OperatingSystems, "OperatingSystem")}
+        For Each pair In HostFilters()
             Dim checkedValues = pair.Item1.CheckedItems.Select(Function(item) parameter(item.Value)).ToList()
             If checkedValues.Count > 0 Then sql &= " AND " & pair.Item2 & " IN (" & String.Join(", ", checkedValues) & ")"
         Next
