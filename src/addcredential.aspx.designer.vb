@@ -648,73 +648,73 @@ Namespace ASP
             __ctrl.ApplyStyleSheetSkin(Me)
             __ctrl.ID = "CredentialDetailsPage"
             Dim __ctrl1 As Label
-            Dim __ctrl2 As Telerik.Web.UI.RadComboBox
+            Dim __ctrl2 As TextBox
             Dim __ctrl3 As Label
-            Dim __ctrl4 As Telerik.Web.UI.RadComboBox
+            Dim __ctrl4 As TextBox
             Dim __ctrl5 As Label
-            Dim __ctrl6 As RadioButtonList
-            Dim __ctrl7 As HtmlTable
-            Dim __ctrl8, __ctrl9 As HtmlGenericControl
-            Dim __ctrl10 As TextBox
+            Dim __ctrl6 As TextBox
+            Dim __ctrl7 As Label
+            Dim __ctrl8 As Telerik.Web.UI.RadComboBox
+            Dim __ctrl9 As Label
+            Dim __ctrl10 As Telerik.Web.UI.RadComboBox
             Dim __ctrl11 As Label
-            Dim __ctrl12 As TextBox
+            Dim __ctrl12 As Telerik.Web.UI.RadComboBox
             Dim __ctrl13 As Label
-            Dim __ctrl14 As TextBox
-            Dim __ctrl15 As Label
-            Dim __ctrl16 As Telerik.Web.UI.RadComboBox
-            Dim __ctrl17 As Label
+            Dim __ctrl14 As RadioButtonList
+            Dim __ctrl15 As HtmlTable
+            Dim __ctrl16, __ctrl17 As HtmlGenericControl
             Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2983, 781, True))
             __ctrl1 = Me.__BuildControlLabel2()
             __parser.AddParsedSubObject(__ctrl1)
             __parser.AddParsedSubObject(New LiteralControl("<span class=""requiredField"">*</span>" & vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px; vertical-align: top;"">"))
-            __ctrl10 = Me.__BuildControlDescription()
-            __parser.AddParsedSubObject(__ctrl10)
-            __parser.AddParsedSubObject(New LiteralControl("<br />" & vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>" & vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td style=""height: 25px; width: 160px; vertical-align: top;"">"))
-            __ctrl11 = Me.__BuildControlLabel5()
-            __parser.AddParsedSubObject(__ctrl11)
-            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px; vertical-align: top;"">"))
-            __ctrl12 = Me.__BuildControlHostName()
-            __parser.AddParsedSubObject(__ctrl12)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3764, 471, True))
-            __ctrl13 = Me.__BuildControlLabel7()
-            __parser.AddParsedSubObject(__ctrl13)
-            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px; vertical-align: top;"">"))
-            __ctrl14 = Me.__BuildControlHostNameExclude()
-            __parser.AddParsedSubObject(__ctrl14)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4235, 334, True))
-            __ctrl15 = Me.__BuildControlLabel12()
-            __parser.AddParsedSubObject(__ctrl15)
-            __parser.AddParsedSubObject(New LiteralControl("<span class=""requiredField"">*</span></td>" & vbCrLf & "                                        <td style=""height: 25px;"">" & vbCrLf & "                                                "))
-            __ctrl16 = Me.__BuildControlSites()
-            __parser.AddParsedSubObject(__ctrl16)
-            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>" & vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td style=""height: 25px; width: 160px;"">"))
-            __ctrl17 = Me.__BuildControlLabel1()
-            __parser.AddParsedSubObject(__ctrl17)
-            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px;"">"))
-            __ctrl2 = Me.__BuildControlHostTypes()
+            __ctrl2 = Me.__BuildControlDescription()
             __parser.AddParsedSubObject(__ctrl2)
-            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>" & vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td style=""height: 25px; width: 160px;"">"))
-            __ctrl3 = Me.__BuildControlLabel3()
+            __parser.AddParsedSubObject(New LiteralControl("<br />" & vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>" & vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td style=""height: 25px; width: 160px; vertical-align: top;"">"))
+            __ctrl3 = Me.__BuildControlLabel5()
             __parser.AddParsedSubObject(__ctrl3)
-            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px;"">" & vbCrLf & "                                            "))
-            __ctrl4 = Me.__BuildControlOperatingSystems()
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px; vertical-align: top;"">"))
+            __ctrl4 = Me.__BuildControlHostName()
             __parser.AddParsedSubObject(__ctrl4)
-            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>" & vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td style=""height: 25px; width: 160px;"">"))
-            __ctrl5 = Me.__BuildControlLabel6()
+            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3764, 471, True))
+            __ctrl5 = Me.__BuildControlLabel7()
             __parser.AddParsedSubObject(__ctrl5)
-            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px;"">" & vbCrLf & "                                            "))
-            __ctrl6 = Me.__BuildControlRemoteConnectionType()
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px; vertical-align: top;"">"))
+            __ctrl6 = Me.__BuildControlHostNameExclude()
             __parser.AddParsedSubObject(__ctrl6)
-            __parser.AddParsedSubObject(New LiteralControl("                                    " & vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>                                    " & vbCrLf & "                                </table>" & vbCrLf & vbCrLf & "                                "))
-            __ctrl7 = Me.__BuildControlLinkPasswordTable()
+            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4235, 334, True))
+            __ctrl7 = Me.__BuildControlLabel12()
             __parser.AddParsedSubObject(__ctrl7)
-            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "                                 "))
-            __ctrl8 = Me.__BuildControlTeamviewerAlert()
+            __parser.AddParsedSubObject(New LiteralControl("<span class=""requiredField"">*</span></td>" & vbCrLf & "                                        <td style=""height: 25px;"">" & vbCrLf & "                                                "))
+            __ctrl8 = Me.__BuildControlSites()
             __parser.AddParsedSubObject(__ctrl8)
-            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                 "))
-            __ctrl9 = Me.__BuildControlSQLServerAlert()
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>" & vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td style=""height: 25px; width: 160px;"">"))
+            __ctrl9 = Me.__BuildControlLabel1()
             __parser.AddParsedSubObject(__ctrl9)
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px;"">"))
+            __ctrl10 = Me.__BuildControlHostTypes()
+            __parser.AddParsedSubObject(__ctrl10)
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>" & vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td style=""height: 25px; width: 160px;"">"))
+            __ctrl11 = Me.__BuildControlLabel3()
+            __parser.AddParsedSubObject(__ctrl11)
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px;"">" & vbCrLf & "                                            "))
+            __ctrl12 = Me.__BuildControlOperatingSystems()
+            __parser.AddParsedSubObject(__ctrl12)
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>" & vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td style=""height: 25px; width: 160px;"">"))
+            __ctrl13 = Me.__BuildControlLabel6()
+            __parser.AddParsedSubObject(__ctrl13)
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""height: 25px;"">" & vbCrLf & "                                            "))
+            __ctrl14 = Me.__BuildControlRemoteConnectionType()
+            __parser.AddParsedSubObject(__ctrl14)
+            __parser.AddParsedSubObject(New LiteralControl("                                    " & vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>                                    " & vbCrLf & "                                </table>" & vbCrLf & vbCrLf & "                                "))
+            __ctrl15 = Me.__BuildControlLinkPasswordTable()
+            __parser.AddParsedSubObject(__ctrl15)
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "                                 "))
+            __ctrl16 = Me.__BuildControlTeamviewerAlert()
+            __parser.AddParsedSubObject(__ctrl16)
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                 "))
+            __ctrl17 = Me.__BuildControlSQLServerAlert()
+            __parser.AddParsedSubObject(__ctrl17)
             __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4569, 285, True))
             Return __ctrl
         End Function
