@@ -741,9 +741,7 @@ Namespace ASP
         End Function
 
         Public Sub __DataBind__control34(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim container As Telerik.Web.UI.GridItem
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-            container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
             target.SetDataBoundString(0, System.Convert.ToString(Me.Eval("HostID"), System.Globalization.CultureInfo.CurrentCulture))
         End Sub
 
@@ -795,9 +793,7 @@ Namespace ASP
         End Function
 
         Public Sub __DataBind__control39(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim container As Telerik.Web.UI.GridItem
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-            container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
             target.SetDataBoundString(0, System.Convert.ToString(System.Web.HttpUtility.HtmlEncode(Me.Eval("HostName")), System.Globalization.CultureInfo.CurrentCulture))
         End Sub
 
