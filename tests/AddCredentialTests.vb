@@ -1,4 +1,4 @@
-' One test a job of the Add Credential page (see shared DESIGN), then the rules those jobs rest on.
+' What a user does on the Add Credential page, a test each, then the rules that it rests on.
 <Collection("Site")>
 Public Class AddCredentialTests
     Private ReadOnly site As Site
